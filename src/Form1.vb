@@ -46,10 +46,13 @@ Public Class Form1
         If File.Exists(My.Application.Info.DirectoryPath & "\score.txt") Then
             FileNum2 = FreeFile()
             FileOpen(FileNum2, "score.txt", OpenMode.Input)
-            Label13.Text = LineInput(FileNum2)
-            Label17.Text = LineInput(FileNum2)
-            Label28.Text = LineInput(FileNum2)
-            Label30.Text = LineInput(FileNum2)
+            ' An empty score.txt, as the first start leaves it, means no best score yet.
+            If Not EOF(FileNum2) Then
+                Label13.Text = LineInput(FileNum2)
+                Label17.Text = LineInput(FileNum2)
+                Label28.Text = LineInput(FileNum2)
+                Label30.Text = LineInput(FileNum2)
+            End If
             FileClose(FileNum2)
         Else
 

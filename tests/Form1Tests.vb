@@ -1,3 +1,4 @@
+Imports System.Reflection
 Imports NauczycielSlowek
 
 Public Class Form1Tests
@@ -24,6 +25,23 @@ Public Class Form1Tests
         Return f
     End Function
 
+    ''' <summary>Presses Enter in TextBox4, the answer box.</summary>
+    Private Sub PressEnter(ByVal f As Form1)
+        GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f.TextBox4, {New KeyEventArgs(Keys.Enter)})
+    End Sub
+
+    ''' <summary>Closes the window, answering its boxes in order with the given button and text pairs.</summary>
+    Private Function Close(ByVal f As Form1, ByVal ParamArray answers As String()) As Dialogs
+        Dim d As New Dialogs()
+        For i = 0 To answers.Length - 1 Step 2
+            d.Answer(answers(i), answers(i + 1))
+        Next
+        f.Close()
+        Application.DoEvents()
+        d.Dispose()
+        Return d
+    End Function
+
     Public Sub Dispose() Implements IDisposable.Dispose
         For Each f In opened
             f.Dispose()
@@ -39,5 +57,43 @@ Public Class Form1Tests
         f = Start("")
         Assert.Equal("0", f.Label23.Text)
         Assert.False(f.Button4.Enabled Or f.Button6.Enabled)
+    End Sub
+
+    <Fact>
+    Public Sub SecondStartOnAnEmptyScoreFileOpensTheWindow()
+        Start(ThreePairs)
+        Assert.Equal(0, New FileInfo(Path.Combine(folder, "score.txt")).Length)
+        Dim f = Start(ThreePairs)
+        Assert.True(f.Visible)
+        Assert.Equal("-", f.Label13.Text)
+        Assert.Equal("0", f.Label17.Text)
+        Assert.Equal("3", f.Label23.Text)
+    End Sub
+
+    ''' <summary>A test round with one correct answer and a second draw, which scores 1.</summary>
+    Private Function BeatBestScore() As Form1
+        Dim f = Start(ThreePairs)
+        f.Button6.PerformClick()
+        f.TextBox4.Text = f.Label3.Text.ToUpper
+        PressEnter(f)
+        PressEnter(f)
+        Assert.Equal("1", f.Label16.Text)
+        Return f
+    End Function
+
+    <Fact>
+    Public Sub BestScoreIsSavedUnderTheGivenNameAndShownAtTheNextStart()
+        Dim seen = Close(BeatBestScore(), "OK", "Ala").Seen
+        Assert.Equal("User Input: ", seen.Single())
+        Dim lines = File.ReadAllLines(Path.Combine(folder, "score.txt"))
+        Assert.Equal({"Ala", "1", "0"}, lines.Take(3))
+        Dim f = Start(ThreePairs)
+        Assert.Equal({"Ala", "1", "0", lines(3)}, {f.Label13.Text, f.Label17.Text, f.Label28.Text, f.Label30.Text})
+    End Sub
+
+    <Fact>
+    Public Sub AnEmptyNameSavesNoBestScore()
+        Close(BeatBestScore(), "OK", "")
+        Assert.Equal(0, New FileInfo(Path.Combine(folder, "score.txt")).Length)
     End Sub
 End Class
