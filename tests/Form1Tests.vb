@@ -1,4 +1,7 @@
+Imports System.Net
+Imports System.Net.Sockets
 Imports System.Reflection
+Imports System.Threading
 Imports NauczycielSlowek
 
 Public Class Form1Tests
@@ -95,5 +98,37 @@ Public Class Form1Tests
     Public Sub AnEmptyNameSavesNoBestScore()
         Close(BeatBestScore(), "OK", "")
         Assert.Equal(0, New FileInfo(Path.Combine(folder, "score.txt")).Length)
+    End Sub
+
+    <Fact>
+    Public Sub CheckForUpdatesAsksTheUpdateServerThroughTheProxy()
+        Dim f = Start(ThreePairs)
+        Dim probe As New TcpListener(IPAddress.Loopback, 0)
+        probe.Start()
+        Dim port = CType(probe.LocalEndpoint, IPEndPoint).Port
+        probe.Stop()
+        WebRequest.DefaultWebProxy = New WebProxy("http://127.0.0.1:" & port)
+        Using d As New Dialogs()
+            d.Answer("OK")
+            f.SprawdzAktualizacjeToolStripMenuItem.PerformClick()
+            Assert.EndsWith(": Nie ma nowej aktualizacji", d.Seen.Single())
+        End Using
+
+        Dim server As New Thread(Sub() UpdateServer.Program.Main({port.ToString, Path.Combine(folder, "files")}))
+        server.IsBackground = True
+        server.Start()
+        For i = 1 To 100
+            Try
+                Call New TcpClient("127.0.0.1", port).Close()
+                Exit For
+            Catch ex As SocketException
+                Thread.Sleep(50)
+            End Try
+        Next
+        Using d As New Dialogs()
+            d.Answer("No")
+            f.SprawdzAktualizacjeToolStripMenuItem.PerformClick()
+            Assert.Equal("Aktualizacja: Istnieje nowa aktualizacja. Wersja 1.0.1, czy chcesz ją pobrać ?", d.Seen.Single())
+        End Using
     End Sub
 End Class
