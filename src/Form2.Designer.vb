@@ -41,7 +41,7 @@ Partial Class Form2
         Me.ClientSize = New System.Drawing.Size(284, 61)
         Me.Controls.Add(Me.Label1)
         Me.Name = "Form2"
-        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "O programie"
         Me.ResumeLayout(False)
         Me.PerformLayout()

@@ -1,4 +1,3 @@
-Imports System.Collections
 Imports System.Reflection
 
 Friend Module Dialogs
@@ -15,7 +14,7 @@ Friend Module Dialogs
             AddHandler timer.Tick,
                 Sub()
                     For Each box As Form In New ArrayList(Application.OpenForms)
-                        If Not box.Modal OrElse handled.Contains(box) OrElse handled.Count * 2 >= answers.Length Then Continue For
+                        If Not (box.Modal And box.Visible) OrElse handled.Contains(box) OrElse handled.Count * 2 >= answers.Length Then Continue For
                         Dim button = answers(handled.Count * 2), text = answers(handled.Count * 2 + 1)
                         handled.Add(box)
                         Dim message = box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)

@@ -1,3 +1,4 @@
+Imports System.IO
 Imports System.Net
 Imports System.Net.Sockets
 Imports System.Reflection
@@ -15,12 +16,12 @@ Public Class Form1Tests
     Public Sub New()
         Environment.CurrentDirectory = folder
         File.Delete(Path.Combine(folder, "score.txt"))
-        File.Delete(Path.Combine(folder, "biblioteka", "tymczasowy.txt"))
+        File.Delete(Library("tymczasowy.txt"))
     End Sub
 
     ''' <summary>Writes the word list beside the program and opens the main window as the program does.</summary>
     Private Function Start(ByVal list As String) As Form1
-        File.WriteAllText(Path.Combine(folder, "biblioteka", "slowka.txt"), list)
+        File.WriteAllText(Library("slowka.txt"), list)
         Dim f As New Form1()
         opened.Add(f)
         f.Show()
@@ -116,7 +117,7 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub AnEmptyNameSavesNoBestScore()
-        Answering(AddressOf BeatBestScore().Close, "OK", "")
+        Assert.Equal("User Input: ", Answering(AddressOf BeatBestScore().Close, "OK", "").Single())
         Assert.Equal(0, New FileInfo(Path.Combine(folder, "score.txt")).Length)
     End Sub
 

@@ -3,6 +3,9 @@
 ' folder, 404 for any other. Usage: mono UpdateServer.exe PORT FOLDER
 ' Mono's WebRequest sends its requests to the proxy named by http_proxy, with the full address in
 ' the request line, so pointing http_proxy at this port brings the program's requests here.
+Imports System.IO
+Imports System.Net
+
 Public Module Program
     Public Sub Main(ByVal args As String())
         Dim folder = Path.GetFullPath(args(1))
