@@ -45,7 +45,7 @@ Public Class Form1
 
         If File.Exists(My.Application.Info.DirectoryPath & "\score.txt") Then
             FileNum2 = FreeFile()
-            FileOpen(FileNum2, "score.txt", OpenMode.Input)
+            FileOpen(FileNum2, My.Application.Info.DirectoryPath & "\score.txt", OpenMode.Input)
             ' An empty score.txt, as the first start leaves it, means no best score yet.
             If Not EOF(FileNum2) Then
                 Label13.Text = LineInput(FileNum2)
@@ -329,7 +329,7 @@ Public Class Form1
                 Dim FileNum3 = FreeFile()
                 ' Writes name, score, minutes and date in the order Form1_Load reads them into
                 ' Label13, Label17, Label28 and Label30. Keep both in step.
-                FileOpen(FileNum3, "score.txt", OpenMode.Output)
+                FileOpen(FileNum3, My.Application.Info.DirectoryPath & "\score.txt", OpenMode.Output)
 
 
                 PrintLine(FileNum3, name)

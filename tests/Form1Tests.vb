@@ -107,6 +107,8 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub BestScoreIsSavedUnderTheGivenNameAndShownAtTheNextStart()
+        ' Started from another folder, the program still keeps score.txt beside itself.
+        Environment.CurrentDirectory = Path.GetTempPath()
         Dim seen = Answering(AddressOf BeatBestScore().Close, "OK", "Ala")
         Assert.Equal("User Input: ", seen.Single())
         Dim lines = File.ReadAllLines(Path.Combine(folder, "score.txt"))
