@@ -190,7 +190,7 @@ Public Class Form1
     End Sub
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
-        Process.Start(ToolStripTextBox1.Text)
+        If ToolStripTextBox1.Text <> "" Then Process.Start(ToolStripTextBox1.Text)
     End Sub
 
     Private Sub TextBox4_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TextBox4.KeyDown

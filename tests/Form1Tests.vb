@@ -212,6 +212,8 @@ Public Class Form1Tests
         f.Button15.PerformClick()
         Assert.Equal({"0", "", ""}, {f.Label23.Text, f.RichTextBox1.Text, f.ToolStripTextBox1.Text})
         Assert.False(f.Button4.Enabled Or f.Button5.Enabled Or f.Button6.Enabled Or f.Button8.Enabled)
+        ' With no list chosen, "Ręczne zmiany" has no file to open.
+        f.Button3.PerformClick()
     End Sub
 
     <Fact>
