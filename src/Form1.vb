@@ -73,12 +73,12 @@ Public Class Form1
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        textline = ""
-        ar = Nothing
         If TextBox1.Text = "" Or TextBox2.Text = "" Then
             MsgBox("Musisz wpisać słówko po angielsku i po polsku")
             TextBox1.Text = ""
             TextBox2.Text = ""
+            TextBox2.Enabled = False
+            Exit Sub
         ElseIf ToolStripTextBox1.Text = "" Then
 
             ' With no list chosen, new words go into tymczasowy.txt. File.Create empties that file
@@ -99,6 +99,8 @@ Public Class Form1
             PrintLine(a, TextBox1.Text & "/" & TextBox2.Text & "/")
             FileClose(a)
         End If
+        textline = ""
+        ar = Nothing
         FileNum = FreeFile()
         FileOpen(FileNum, ToolStripTextBox1.Text, OpenMode.Input)
         Do Until EOF(FileNum)

@@ -160,6 +160,13 @@ Public Class Form1Tests
         Dim seen = Answering(Sub() Add(f, "house", ""), "OK", Nothing)
         Assert.EndsWith(": Musisz wpisać słówko po angielsku i po polsku", seen.Single())
         Assert.Equal(ThreePairs & "tree/drzewo/" & vbCrLf, File.ReadAllText(Library("slowka.txt")))
+        ' The refused pair does not lengthen the round: the fifth draw of four pairs ends it.
+        f.Button6.PerformClick()
+        For i = 1 To 7
+            PressEnter(f)
+        Next
+        seen = Answering(Sub() PressEnter(f), "OK", Nothing)
+        Assert.EndsWith(": wykorzystałeś wszystkie słówka, musisz zacząć od nowa", seen.Single())
     End Sub
 
     <Fact>
@@ -212,8 +219,11 @@ Public Class Form1Tests
         f.Button15.PerformClick()
         Assert.Equal({"0", "", ""}, {f.Label23.Text, f.RichTextBox1.Text, f.ToolStripTextBox1.Text})
         Assert.False(f.Button4.Enabled Or f.Button5.Enabled Or f.Button6.Enabled Or f.Button8.Enabled)
-        ' With no list chosen, "Ręczne zmiany" has no file to open.
+        ' With no list chosen, "Ręczne zmiany" and a refused Dodaj have no file to open.
         f.Button3.PerformClick()
+        Dim seen = Answering(Sub() Add(f, "", ""), "OK", Nothing)
+        Assert.EndsWith(": Musisz wpisać słówko po angielsku i po polsku", seen.Single())
+        Assert.Equal("0", f.Label23.Text)
     End Sub
 
     <Fact>
