@@ -660,7 +660,7 @@ Public Class Form1
             If result = DialogResult.No Then
 
             ElseIf result = DialogResult.Yes Then
-                System.Diagnostics.Process.Start("updates.example/programy/nauczyciel_slowek/NauczycielSlowek_1.0.1.rar")
+                System.Diagnostics.Process.Start("http://updates.example/programy/nauczyciel_slowek/NauczycielSlowek_1.0.1.rar")
             End If
         Catch ex As Exception
             LRequest = Nothing
