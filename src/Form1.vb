@@ -497,7 +497,6 @@ Public Class Form1
 
                 If .ShowDialog = DialogResult.OK Then
                     FileName = .FileName
-                    ToolStripTextBox1.Text = FileName
                     FileNum = FreeFile()
                     FileOpen(FileNum, FileName, OpenMode.Input)
 
@@ -506,10 +505,13 @@ Public Class Form1
                         ar = textline.Split("/"c)
                     Loop
                     FileClose(FileNum)
+                    ToolStripTextBox1.Text = FileName
                 End If
 
             End With
         Catch
+            FileClose(FileNum)
+            MsgBox("Nie można wczytać pliku " & FileName)
         End Try
 
         ' If the dialog is cancelled, ar keeps the previous list and the count is recomputed from
@@ -606,7 +608,6 @@ Public Class Form1
 
                 If .ShowDialog = DialogResult.OK Then
                     FileName = .FileName
-                    ToolStripTextBox1.Text = FileName
                     FileNum = FreeFile()
                     FileOpen(FileNum, FileName, OpenMode.Input)
 
@@ -618,10 +619,13 @@ Public Class Form1
                         ar = textline.Split("/"c)
                     Loop
                     FileClose(FileNum)
+                    ToolStripTextBox1.Text = FileName
                 End If
 
             End With
         Catch
+            FileClose(FileNum)
+            MsgBox("Nie można wczytać pliku " & FileName)
         End Try
         Label23.Text = (((ar.Length) - 1) / 2)
         kontroler = ((ar.Length) - 1) / 2
