@@ -56,7 +56,7 @@ Public Class Form1
             FileClose(FileNum2)
         Else
 
-            File.Create(My.Application.Info.DirectoryPath.ToString + "\score.txt").Dispose()
+            File.Create(My.Application.Info.DirectoryPath + "\score.txt").Dispose()
         End If
 
         ' An empty file leaves ar unset. One empty element makes the count 0.
@@ -66,7 +66,7 @@ Public Class Form1
         ' an even Length and a fractional count such as 1.5, which kontroler rounds.
         Label23.Text = (((ar.Length) - 1) / 2)
         kontroler = ((ar.Length) - 1) / 2
-        ToolStripTextBox1.Text = My.Application.Info.DirectoryPath.ToString + "\biblioteka\slowka.txt"
+        ToolStripTextBox1.Text = My.Application.Info.DirectoryPath + "\biblioteka\slowka.txt"
     End Sub
     Private Sub TextBox1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox1.TextChanged
         TextBox2.Enabled = True
@@ -85,14 +85,14 @@ Public Class Form1
             ' if it already exists.
             File.Create(My.Application.Info.DirectoryPath & "\biblioteka\tymczasowy.txt").Dispose()
 
-            ToolStripTextBox1.Text = My.Application.Info.DirectoryPath.ToString + "\biblioteka\tymczasowy.txt"
+            ToolStripTextBox1.Text = My.Application.Info.DirectoryPath + "\biblioteka\tymczasowy.txt"
             Dim a As Integer = FreeFile()
             FileOpen(a, ToolStripTextBox1.Text, OpenMode.Append)
             ' Each pair is stored as "english/polish/" on its own line, the layout every reader
             ' here splits on "/".
             PrintLine(a, TextBox1.Text & "/" & TextBox2.Text & "/")
             FileClose(a)
-            ToolStripTextBox1.Text = My.Application.Info.DirectoryPath.ToString + "\biblioteka\tymczasowy.txt"
+            ToolStripTextBox1.Text = My.Application.Info.DirectoryPath + "\biblioteka\tymczasowy.txt"
         Else
             Dim a As Integer = FreeFile()
             FileOpen(a, ToolStripTextBox1.Text, OpenMode.Append)
@@ -323,7 +323,7 @@ Public Class Form1
         ' Val gives 0 for text that is not a number, so a blank best score is beaten by any
         ' positive result.
         If Val(Label16.Text) > Val(Label17.Text) Then
-            name = Convert.ToString(InputBox("Uzyskałeś najwyższy wynik, czy chcesz go zapisać?? Jeśli tak wpisz swoje imie w ramkę.", "User Input"))
+            name = InputBox("Uzyskałeś najwyższy wynik, czy chcesz go zapisać?? Jeśli tak wpisz swoje imie w ramkę.", "User Input")
             ' czy jest wpisana jakaś sensowna nazwa
 
             If Not String.IsNullOrEmpty(name) Then
@@ -346,7 +346,7 @@ Public Class Form1
         lopath = My.Application.Info.DirectoryPath + "\biblioteka\tymczasowy.txt"
 
         If File.Exists(lopath) Then
-            Dim result As Integer = MessageBox.Show("Nie zapisałeś tymczasowej listy słówek czy chcesz ją zapisać?", "caption", _
+            Dim result As DialogResult = MessageBox.Show("Nie zapisałeś tymczasowej listy słówek czy chcesz ją zapisać?", "caption", _
                                                     MessageBoxButtons.YesNo)
             If result = DialogResult.No Then
 
@@ -659,7 +659,7 @@ Public Class Form1
             Dim LResponse As WebResponse = LRequest.GetResponse()
             LResponse.Close()
             LRequest = Nothing
-            Dim result As Integer = MessageBox.Show("Istnieje nowa aktualizacja. Wersja 1.0.1, czy chcesz ją pobrać ?", "Aktualizacja", _
+            Dim result As DialogResult = MessageBox.Show("Istnieje nowa aktualizacja. Wersja 1.0.1, czy chcesz ją pobrać ?", "Aktualizacja", _
                                         MessageBoxButtons.YesNo)
             If result = DialogResult.No Then
 
