@@ -254,16 +254,13 @@ Public Class Form1
         TextBox4.Enabled = False
         TextBox4.Text = ""
         RichTextBox1.Clear()
-        Dim losowana As Integer = Nothing
-        Dim indeks As Integer = Nothing
-        indeks = 0
+        Dim indeks As Integer = 0
         ' Only an odd index names a Polish word, with its English word just before it. Losuj still
         ' marks the even indices rejected here as used. The trailing empty element sits at an even
         ' index, so it is never shown. Example: "cat/kot/dog/pies/" splits into 5 elements and
         ' only 1 or 3 is accepted.
         While indeks = 0 Or indeks Mod 2 = 0
-            losowana = Losuj(0, ar.Length - 1)
-            indeks = losowana
+            indeks = Losuj(0, ar.Length - 1)
         End While
         ' kontroler counts pairs not yet asked. At zero the session ends and only Button7 brings
         ' the buttons back.
@@ -291,12 +288,9 @@ Public Class Form1
         ' The overall score is correct answers times the draws made before this one; 4 correct
         ' after 5 draws gives 20. Label10 is set before losowan is incremented below.
         Label16.Text = Label8.Text * Label10.Text
-        Dim losowana As Integer = Nothing
-        Dim losowanie As Integer = Nothing
-        losowanie = 0
-        While losowanie = 0 Or losowanie Mod 2 = 0
-            losowana = Losuj(0, ar.Length - 1)
-            losowanie = losowana
+        Dim indeks As Integer = 0
+        While indeks = 0 Or indeks Mod 2 = 0
+            indeks = Losuj(0, ar.Length - 1)
         End While
         If kontroler = 0 Then
             MsgBox("wykorzystałeś wszystkie słówka, musisz zacząć od nowa")
@@ -305,8 +299,8 @@ Public Class Form1
             Button6.Enabled = False
             Button8.Enabled = False
         Else
-            los(0) = ar(losowanie - 1)
-            los(1) = ar(losowanie)
+            los(0) = ar(indeks - 1)
+            los(1) = ar(indeks)
             Label3.Text = los(0)
             Label4.Text = los(1)
             losowan += 1
@@ -470,9 +464,7 @@ Public Class Form1
 
     Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
-        Dim s As String = ""
-        s = My.Application.Info.DirectoryPath
-        Process.Start(s)
+        Process.Start(My.Application.Info.DirectoryPath)
 
     End Sub
 
