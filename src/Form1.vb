@@ -369,7 +369,7 @@ Public Class Form1
             End If
         End If
         ' The temporary list is removed on every close, whatever was answered above.
-        File.Delete(My.Application.Info.DirectoryPath & "\biblioteka\tymczasowy.txt")
+        File.Delete(lopath)
     End Sub
 
 
@@ -548,7 +548,7 @@ Public Class Form1
             ToolStripTextBox1.Text = s.FileName
             ' After saving, the saved file becomes the current list and the temporary file is no
             ' longer needed.
-            File.Delete(My.Application.Info.DirectoryPath & "\biblioteka\tymczasowy.txt")
+            File.Delete(lopath)
 
         ElseIf wybor = DialogResult.OK Then
             Dim sw As New StreamWriter(s.FileName, True, System.Text.Encoding.Default)
