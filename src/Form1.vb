@@ -11,12 +11,12 @@ Public Class Form1
     Dim textline As String = ""
     Dim losowan As Integer = 0
     Dim score As Integer = 0
-    Dim bul As Boolean
+    Dim doSprawdzenia As Boolean
     Dim test As Boolean = False
     Dim trening As Boolean = False
     Dim proba As Integer = 0
     Dim kontroler As Integer
-    Dim a(10000) As Boolean
+    Dim wylosowane(10000) As Boolean
     Dim minuty As Integer
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Overrides the designer value of 1. The label uses the current culture's decimal
@@ -24,7 +24,7 @@ Public Class Form1
         TrackBar1.Value = 3
         Label31.Text = (TrackBar1.Value * 0.4).ToString + " sec"
         TextBox2.Enabled = False
-        bul = True
+        doSprawdzenia = True
         If File.Exists(My.Application.Info.DirectoryPath & "\biblioteka\slowka.txt") Then
             FileNum = FreeFile()
             FileOpen(FileNum, My.Application.Info.DirectoryPath & "\biblioteka\slowka.txt", OpenMode.Input)
@@ -196,12 +196,12 @@ Public Class Form1
     End Sub
 
     Private Sub TextBox4_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TextBox4.KeyDown
-        ' Enter alternates on bul: the first press reveals and checks the answer, the next one
-        ' draws a new word. Matching ignores letter case.
+        ' Enter alternates on doSprawdzenia: the first press reveals and checks the answer, the next
+        ' one draws a new word. Matching ignores letter case.
         If test = True And trening = False Then
             If e.KeyCode = Keys.Enter Then
                 e.SuppressKeyPress = True
-                If bul = True Then
+                If doSprawdzenia = True Then
                     Label3.Visible = True
                     If Label3.Text.ToUpper = TextBox4.Text.ToUpper Then
                         Label3.ForeColor = Color.LightGreen
@@ -215,17 +215,17 @@ Public Class Form1
                         Label21.Text = proba
                         Label3.ForeColor = Color.Red
                     End If
-                    bul = False
+                    doSprawdzenia = False
                 Else
                     e.SuppressKeyPress = True
                     Losowanie2()
-                    bul = True
+                    doSprawdzenia = True
                 End If
             End If
         ElseIf test = False And trening = True Then
             If e.KeyCode = Keys.Enter Then
                 e.SuppressKeyPress = True
-                If bul = True Then
+                If doSprawdzenia = True Then
                     Label3.Visible = True
                     If Label3.Text.ToUpper = TextBox4.Text.ToUpper Then
                         proba = proba + 1
@@ -236,10 +236,10 @@ Public Class Form1
                         Label21.Text = proba
                         Label3.ForeColor = Color.Red
                     End If
-                    bul = False
+                    doSprawdzenia = False
                 Else
                     Losowanie()
-                    bul = True
+                    doSprawdzenia = True
                 End If
             End If
         End If
@@ -399,7 +399,7 @@ Public Class Form1
         If Not ar Is Nothing Then
             kontroler = ((ar.Length) - 1) / 2
         End If
-        ReDim a(10000)
+        ReDim wylosowane(10000)
         Button4.Enabled = True
         Button5.Enabled = True
         Button6.Enabled = True
@@ -435,9 +435,10 @@ Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Draws a random unused index in min..max and marks it used in a(), so each index comes out at
-    ''' most once until Button7 clears a(). Returns -1 once every index in the range is marked. a()
-    ''' covers indices 0 to 10000, so ar may hold at most 10001 elements, that is 5000 pairs.
+    ''' Draws a random unused index in min..max and marks it used in wylosowane(), so each index comes
+    ''' out at most once until Button7 clears wylosowane(). Returns -1 once every index in the range is
+    ''' marked. wylosowane() covers indices 0 to 10000, so ar may hold at most 10001 elements, that is
+    ''' 5000 pairs.
     ''' </summary>
     Public Function Losuj(ByVal min As Long, ByVal max As Long) As Integer
 
@@ -445,7 +446,7 @@ Public Class Form1
         Dim wynik As Short
         Dim i As Integer
         For i = min To max
-            If Not a(i) Then Exit For
+            If Not wylosowane(i) Then Exit For
         Next
         If i > max Then Return -1
 
@@ -455,9 +456,9 @@ Public Class Form1
         Do
             Application.DoEvents()
             wynik = Int(Rnd() * (max - min + 1) + min)
-        Loop Until a(wynik) = False
+        Loop Until wylosowane(wynik) = False
 
-        a(wynik) = True
+        wylosowane(wynik) = True
         Return wynik
     End Function
 
